@@ -160,7 +160,7 @@ Public Class Form1
 
 
         '画像取得
-        Panel2.BackgroundImage = Image.FromFile(".\pic\waku.bmp")
+        Panel2.BackgroundImage = Image.FromFile("./pic/waku.bmp")
 
         'ランキング読み込み
         Dim rsr As System.IO.StreamReader = New System.IO.StreamReader(".\data\ranking.txt")
@@ -294,13 +294,16 @@ Public Class Form1
         If rank(2, 1) < point Then
             If rank(0, 1) < point Then
                 Dialog1.rank.Text = 1
-                ' Lower places move down before the new score is stored, so no entry is
-                ' overwritten early.
+                ' Lower places move down, names with their scores, before the new score is
+                ' stored, so no entry is overwritten early.
+                rank(2, 0) = rank(1, 0)
                 rank(2, 1) = rank(1, 1)
+                rank(1, 0) = rank(0, 0)
                 rank(1, 1) = rank(0, 1)
                 rank(0, 1) = point
             ElseIf rank(1, 1) < point Then
                 Dialog1.rank.Text = 2
+                rank(2, 0) = rank(1, 0)
                 rank(2, 1) = rank(1, 1)
                 rank(1, 1) = point
             Else
@@ -632,7 +635,7 @@ Public Class Form1
     ''' </summary>
     Private Sub drawblock(ByVal x As Int16, ByVal y As Int16)
         Dim g As Graphics = Panel.CreateGraphics
-        Dim Br As TextureBrush = New TextureBrush(Image.FromFile(".\pic\" & iro & ".bmp"))
+        Dim Br As TextureBrush = New TextureBrush(Image.FromFile("./pic/" & iro & ".bmp"))
         g.FillRectangle(Br, (x - 1) * 40, (y - 1) * 40, 40, 40)
         existB(x, y) = True
         If x > 6 Or y > 10 Or x < 1 Or y < 1 Then
@@ -641,10 +644,10 @@ Public Class Form1
     End Sub
     Private Sub drawRblock(ByVal x As Int16, ByVal y As Int16, ByVal z As Int16)
         Dim g As Graphics = Panel.CreateGraphics
-        Dim Br1 As TextureBrush = New TextureBrush(Image.FromFile(".\pic\blockr.bmp"))
-        Dim Br2 As TextureBrush = New TextureBrush(Image.FromFile(".\pic\blocky.bmp"))
-        Dim Br3 As TextureBrush = New TextureBrush(Image.FromFile(".\pic\blockg.bmp"))
-        Dim Br4 As TextureBrush = New TextureBrush(Image.FromFile(".\pic\blockp.bmp"))
+        Dim Br1 As TextureBrush = New TextureBrush(Image.FromFile("./pic/blockr.bmp"))
+        Dim Br2 As TextureBrush = New TextureBrush(Image.FromFile("./pic/blocky.bmp"))
+        Dim Br3 As TextureBrush = New TextureBrush(Image.FromFile("./pic/blockg.bmp"))
+        Dim Br4 As TextureBrush = New TextureBrush(Image.FromFile("./pic/blockp.bmp"))
         Dim Br As TextureBrush
         Br = Br1
         ' The block colour follows the entry direction: red, yellow, green and purple for z 0 to
