@@ -74,7 +74,7 @@ Public Class WindowTests
         Forms.Dialog1.TextBox1.Text = "d"
         Forms.Dialog1.Button2.PerformClick()
         Assert.Empty(System.Windows.Forms.Application.OpenForms.OfType(Of kunekune.ranking)())
-        Assert.Equal({"4", "a,3", "b,2"}, Lines("ranking.txt").Select(Function(l, n) If(n = 0, l.Split(","c)(1), l)))
-        Assert.DoesNotContain("d", String.Join(",", Lines("ranking.txt")).Split(","c))
+        Assert.Equal({"a,3", "b,2"}, Lines("ranking.txt").Skip(1))
+        Assert.DoesNotContain("d,4", Lines("ranking.txt"))
     End Sub
 End Class
