@@ -271,7 +271,7 @@ Public Class Form1
         Next
     End Sub
     Dim speed As Int16 = 2
-    Dim rank(2, 1) As Object
+    Friend rank(2, 1) As Object
     ''' <summary>
     ''' Stops play and clears the board. The ranking file is rewritten only when point is strictly
     ''' greater than third place, so a tie does not enter.
@@ -358,6 +358,7 @@ Public Class Form1
         If kazu = 50 Then
             L2.Visible = True
             syuuryou(kazu)
+            Exit Sub
 
         End If
 
@@ -411,10 +412,15 @@ Public Class Form1
         '同じ座標にブロックがあれば
         If existB(jibunX(0), jibunY(0)) = True Then
             syuuryou(kazu)
+            Exit Sub
         End If
 
+        ' A head off the board ends the game inside drawblock, and the tick ends with it.
         For i = 1 To kazu
             drawblock(jibunX(i - 1), jibunY(i - 1))
+            If Timer1.Enabled = False Then
+                Exit Sub
+            End If
         Next
 
         '1頭身増える
@@ -500,6 +506,7 @@ Public Class Form1
                 newR = newR - 1
                 If newR = 0 Then
                     syuuryou(kazu)
+                    Exit Sub
                 ElseIf existB(newR, newRy) = True Then
                     drawblock(jibunX(kazu), jibunY(kazu))
                     kazu = kazu + 1
@@ -527,6 +534,7 @@ Public Class Form1
                 newL = newL + 1
                 If newL = 7 Then
                     syuuryou(kazu)
+                    Exit Sub
                 ElseIf existB(newL, newLy) = True Then
                     drawblock(jibunX(kazu), jibunY(kazu))
                     kazu = kazu + 1
@@ -553,6 +561,7 @@ Public Class Form1
                 newU = newU + 1
                 If newU = 11 Then
                     syuuryou(kazu)
+                    Exit Sub
                 ElseIf existB(newUx, newU) = True Then
                     drawblock(jibunX(kazu), jibunY(kazu))
                     kazu = kazu + 1
@@ -576,6 +585,7 @@ Public Class Form1
                 newD = newD - 1
                 If newD = 0 Then
                     syuuryou(kazu)
+                    Exit Sub
                 ElseIf existB(newDx, newD) = True Then
                     drawblock(jibunX(kazu), jibunY(kazu))
                     kazu = kazu + 1
@@ -635,8 +645,12 @@ Public Class Form1
     ''' </summary>
     Private Sub drawblock(ByVal x As Int16, ByVal y As Int16)
         Dim g As Graphics = Panel.CreateGraphics
-        Dim Br As TextureBrush = New TextureBrush(Image.FromFile("./pic/" & iro & ".bmp"))
+        Dim pic As Image = Image.FromFile("./pic/" & iro & ".bmp")
+        Dim Br As TextureBrush = New TextureBrush(pic)
         g.FillRectangle(Br, (x - 1) * 40, (y - 1) * 40, 40, 40)
+        Br.Dispose()
+        pic.Dispose()
+        g.Dispose()
         existB(x, y) = True
         If x > 6 Or y > 10 Or x < 1 Or y < 1 Then
             syuuryou(kazu)
@@ -678,6 +692,7 @@ Public Class Form1
         g.DrawRectangle(Pens.DarkGray, (x - 1) * 40, (y - 1) * 40, 39, 39)
         g.DrawLine(Pens.DimGray, (x - 1) * 40, (y - 1) * 40, (x - 1) * 40, 40 * y - 2)
         g.DrawLine(Pens.DimGray, (x - 1) * 40, (y - 1) * 40, 40 * x - 2, (y - 1) * 40)
+        g.Dispose()
         existB(x, y) = False
 
     End Sub
@@ -687,6 +702,7 @@ Public Class Form1
         g.DrawRectangle(Pens.DarkGray, (x - 1) * 40, (y - 1) * 40, 39, 39)
         g.DrawLine(Pens.DimGray, (x - 1) * 40, (y - 1) * 40, (x - 1) * 40, 40 * y - 2)
         g.DrawLine(Pens.DimGray, (x - 1) * 40, (y - 1) * 40, 40 * x - 2, (y - 1) * 40)
+        g.Dispose()
         existR(x, y, z) = False
 
     End Sub

@@ -18,6 +18,14 @@ Public Class PlayTests
         Assert.True(Forms.Form1.L.Visible)
         Assert.False(Forms.Form1.Timer1.Enabled)
         Assert.False(Forms.Form1.Btyu.Enabled)
+        ' The tick ends with the game, so nothing is drawn again on the cleared board.
+        Dim board(,) As Boolean = Field("existB")
+        Dim sliding(,,) As Boolean = Field("existR")
+        For x = 1 To 6
+            For y = 1 To 10
+                Assert.False(board(x, y) Or sliding(x, y, 0) Or sliding(x, y, 1) Or sliding(x, y, 2) Or sliding(x, y, 3))
+            Next
+        Next
     End Sub
 
     Private Shared Sub AssertNewGame()
@@ -100,6 +108,7 @@ Public Class PlayTests
     <Fact>
     Public Sub HeadLeavingTheBoardEndsTheGame()
         StartGame()
+        Lengthen(10)
         Press(Keys.Left)
         Tick(2)
         Assert.False(Forms.Form1.L.Visible)
@@ -126,6 +135,10 @@ Public Class PlayTests
         Field("newblock")(1) = True
         SetField("newL", CShort(6))
         SetField("newLy", CShort(2))
+        ' A block from the bottom, in the middle of column 5, still slides on.
+        Field("newblock")(3) = True
+        SetField("newDx", CShort(5))
+        SetField("newD", CShort(5))
         Tick()
         Assert.False(Forms.Form1.L.Visible)
         Tick()
@@ -138,7 +151,7 @@ Public Class PlayTests
         Lengthen(50)
         Tick()
         Assert.True(Forms.Form1.L2.Visible)
-        Assert.False(Forms.Form1.Timer1.Enabled)
+        AssertGameOver()
     End Sub
 
     <Fact>

@@ -58,6 +58,11 @@ Public Class WindowTests
         Assert.Equal({"a", "d", "b", "5", "4", "3"}, {r.Name1.Text, r.Name2.Text, r.Name3.Text, r.Point1.Text, r.Point2.Text, r.Point3.Text})
         r.Button1.PerformClick()
         Assert.Equal({"a,5", "d,4", "b,3"}, Lines("ranking.txt"))
+        ' A second high score in the same session keeps the name entered before.
+        Forms.Form1.Bstart.PerformClick()
+        Press(Keys.Left)
+        Tick(3)
+        Assert.Equal({"a,5", "d,4", "b,4"}, Lines("ranking.txt"))
     End Sub
 
     <Fact>
