@@ -197,7 +197,7 @@ Public Class Form1
         '構えポジション
         TextBox1.Focus()
     End Sub
-    Private Sub Btyuu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btyu.Click
+    Private Sub Btyu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btyu.Click
         ' The button caption doubles as the pause state, so it must match these strings exactly.
         If Btyu.Text = "中断" Then
             Timer1.Enabled = False
