@@ -4,36 +4,36 @@ Public Class optionss
     Private Sub optionss_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Lines are read in fixed order: pause first, then colour. A missing line reads as Nothing
         ' and falls to the Else default.
-        Dim okisa As New System.IO.StreamReader(".\data\option.txt")
-        If okisa.ReadLine = "nasi" Then
+        Dim rd As New System.IO.StreamReader(".\data\option.txt")
+        If rd.ReadLine = "nasi" Then
             tyu2.Checked = True
         Else
             tyu1.Checked = True
         End If
-        If okisa.ReadLine = "kuro" Then
+        If rd.ReadLine = "kuro" Then
             kuro.Checked = True
         Else
             ao.Checked = True
         End If
-        okisa.Close()
+        rd.Close()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' False overwrites the file, so write lines in the order Load reads them.
-        Dim okisa As New System.IO.StreamWriter(".\data\option.txt", False)
+        Dim sw As New System.IO.StreamWriter(".\data\option.txt", False)
         If tyu2.Checked = True Then
-            okisa.WriteLine("nasi")
+            sw.WriteLine("nasi")
         Else
-            okisa.WriteLine("ari")
+            sw.WriteLine("ari")
         End If
         If kuro.Checked = True Then
-            okisa.WriteLine("kuro")
+            sw.WriteLine("kuro")
         Else
-            okisa.WriteLine("ao")
+            sw.WriteLine("ao")
         End If
         ' Load never reads this third line.
-        okisa.WriteLine(500)
-        okisa.Close()
+        sw.WriteLine(500)
+        sw.Close()
         Me.Close()
     End Sub
 
